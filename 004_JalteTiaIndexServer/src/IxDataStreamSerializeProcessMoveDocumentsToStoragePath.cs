@@ -1,0 +1,38 @@
+using System;
+using System.Resources;
+
+using IxDataStream=JalteTia.IndexServer.IxDataStream;
+
+namespace JalteTia.IndexServer
+{
+    /// <summary>It's a class for serialising IndexServer-objects of type "ProcessMoveDocumentsToStoragePath"</summary>
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("JalteTia", "1.0.0.0")]
+    internal class IxDataStreamSerializeProcessMoveDocumentsToStoragePath : IxDataStreamSerializeValueClass
+    {
+        public override object createObject()
+        {
+            return new ProcessMoveDocumentsToStoragePath();
+        }
+
+        public override object createArray(int size)
+        {
+            return new ProcessMoveDocumentsToStoragePath[size];
+        }
+
+        public override void read(IxDataStream.Input strm, Object obj)
+        {
+            base.read(strm, obj);
+            var a = (ProcessMoveDocumentsToStoragePath)obj;
+            a.pathId = strm.readString();
+        }
+
+        public override void write(IxDataStream.Output strm, Object obj)
+        {
+            base.write(strm, obj);
+            var a = (ProcessMoveDocumentsToStoragePath)obj;
+            strm.writeString(a.pathId);
+        }
+
+    }
+
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServerFS {
+	/// <summary>
+	/// Holds namespace documentation only.
+	/// </summary>
+	class NamespaceDoc
+	{
+	}
+}

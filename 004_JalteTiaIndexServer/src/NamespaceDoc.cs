@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer {
+	/// <summary>
+	/// Holds namespace documentation only.
+	/// </summary>
+	class NamespaceDoc
+	{
+	}
+}
