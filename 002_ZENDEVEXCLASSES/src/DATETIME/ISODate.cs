@@ -38,7 +38,7 @@ namespace ZENDEVEX.CLASSES.DATETIME
       if (D <= 8 - y && y > 4)
       {
         nextWeek = yyyy - 1;
-        if (y == 5 || (y == 6 && y > 4))
+        if (y == 5 || (y == 6 && IsLeapYear(yyyy - 1)))
         {
           j = 53;
         }
@@ -107,6 +107,8 @@ namespace ZENDEVEX.CLASSES.DATETIME
       int dd;
       int ww = ISOWeekNumber(dt);
       dd =  WeekDay(dt);
+      if (ww == 1 && dt.Month == 12) yyyy++;
+      else if (ww >= 52 && dt.Month == 1) yyyy--;
       str = yyyy.ToString("d0") + "-" + ww.ToString("d0") + "-" + dd.ToString("d0");
       return str;
     }
