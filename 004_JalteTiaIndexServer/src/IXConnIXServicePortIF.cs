@@ -1637,13 +1637,13 @@ public virtual LoginResult loginAdmin(string userName, string userPwd, string cl
 	}
 }
 
-public virtual LoginResult loginEloProf(int userId, string certificate, string clientComputer) {
+public virtual LoginResult loginObsalinProf(int userId, string certificate, string clientComputer) {
 	int loginCountBeforeCall = ixsl.getLoginCount();
 	for (int i=0; ; i++)
 	{
 		try 
 		{
-			return ixsl.ix.loginEloProf(ixsl.ci, userId, certificate, clientComputer);
+			return ixsl.ix.loginObsalinProf(ixsl.ci, userId, certificate, clientComputer);
 		}
 		catch(Exception ex)
 		{

@@ -538,7 +538,7 @@ namespace JalteTia.IndexServer
 			  // ----- de.elo.ix.client IxDataStreamMethodIXServicePortIFLoginAdmin
 			  reg.registerClass("de.elo.ix.client.IxDataStreamMethodIXServicePortIFLoginAdmin",(new IxDataStreamMethodIXServicePortIFLoginAdmin()).GetType(),"[Lde.elo.ix.client.IxDataStreamMethodIXServicePortIFLoginAdmin;",(new IxDataStreamMethodIXServicePortIFLoginAdmin[0]).GetType(),new IxDataStreamMethodIXServicePortIFLoginAdmin());
 			  // ----- de.elo.ix.client IxDataStreamMethodIXServicePortIFLoginEloProf
-			  reg.registerClass("de.elo.ix.client.IxDataStreamMethodIXServicePortIFLoginEloProf",(new IxDataStreamMethodIXServicePortIFLoginEloProf()).GetType(),"[Lde.elo.ix.client.IxDataStreamMethodIXServicePortIFLoginEloProf;",(new IxDataStreamMethodIXServicePortIFLoginEloProf[0]).GetType(),new IxDataStreamMethodIXServicePortIFLoginEloProf());
+			  reg.registerClass("de.elo.ix.client.IxDataStreamMethodIXServicePortIFLoginEloProf",(new IxDataStreamMethodIXServicePortIFLoginObsalinProf()).GetType(),"[Lde.elo.ix.client.IxDataStreamMethodIXServicePortIFLoginEloProf;",(new IxDataStreamMethodIXServicePortIFLoginObsalinProf[0]).GetType(),new IxDataStreamMethodIXServicePortIFLoginObsalinProf());
 			  // ----- de.elo.ix.client IxDataStreamMethodIXServicePortIFLoginKerberos
 			  reg.registerClass("de.elo.ix.client.IxDataStreamMethodIXServicePortIFLoginKerberos",(new IxDataStreamMethodIXServicePortIFLoginKerberos()).GetType(),"[Lde.elo.ix.client.IxDataStreamMethodIXServicePortIFLoginKerberos;",(new IxDataStreamMethodIXServicePortIFLoginKerberos[0]).GetType(),new IxDataStreamMethodIXServicePortIFLoginKerberos());
 			  // ----- de.elo.ix.client IxDataStreamMethodIXServicePortIFLogout

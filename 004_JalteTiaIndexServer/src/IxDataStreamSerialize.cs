@@ -1,6 +1,6 @@
 using System;
 using System.Resources;
-using IxDataStream = de.elo.ix.netprotocol.IxDataStream;
+using IxDataStream = JalteTia.IndexServer.IxDataStream;
 namespace JalteTia.IndexServer
 {
     [System.CodeDom.Compiler.GeneratedCode("JalteTia", "1.0.0.0")]

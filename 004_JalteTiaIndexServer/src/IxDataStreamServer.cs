@@ -41,7 +41,7 @@ public class IxDataStreamServer {
   public void processRequest( String clientStreamVersion, Stream inputStream, Stream outputStream ) {
     // A null client version marks the shared-memory path, which reads with the maximum stream
     // version.
-    String streamVersion = (clientStreamVersion == null ? Input.MAX_STREAM_VERSION : serverStreamVersion);
+    String streamVersion = (clientStreamVersion == null ? IxDataStream.MAX_STREAM_VERSION : serverStreamVersion);
     Input inStrm = new Input( inputStream, registry, streamVersion );
     Method m = null;
     // If the request's version is newer than the server's, no method is read or run, and null is

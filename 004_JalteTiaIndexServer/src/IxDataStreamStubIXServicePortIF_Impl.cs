@@ -7,7 +7,7 @@ namespace JalteTia.IndexServer
 
 		protected IxDataStreamStub stub;
 
-		public IxDataStreamStubIXServicePortIF_Impl(string ixUrl, int timeoutSeconds) {
+		public IxDataStreamStubIXServicePortIF_Impl(string ixUrl, int timeoutSeconds) : base(null) {
 			stub = new IxDataStreamStub(ixUrl, timeoutSeconds);
 		}
 

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class ActivityProjectDataC
+  {
+    public int lnOptValue;
+    public int lnProject;
+  }
+}

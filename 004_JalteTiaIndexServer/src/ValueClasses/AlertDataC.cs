@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class AlertDataC
+  {
+    public int lnMemo;
+  }
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class ArcPath : ValueClass
+  {
+    public IdName[] path;
+    public string pathAsString;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class Bitset
+  {
+    public long v;
+  }
+}

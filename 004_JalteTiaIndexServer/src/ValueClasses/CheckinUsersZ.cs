@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class CheckinUsersZ : ValueClass
+  {
+    public long bset;
+  }
+}

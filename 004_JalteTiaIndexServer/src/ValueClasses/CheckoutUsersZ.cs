@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class CheckoutUsersZ : ValueClass
+  {
+    public long bset;
+  }
+}

@@ -1,0 +1,9 @@
+namespace JalteTia.IndexServer
+{
+  public class ColorDataInternC
+  {
+    public int lnGuid;
+    public int lnName;
+    public int lnTStamp;
+  }
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class CombineAclOptions
+  {
+    public string lhsAclStr;
+    public string rhsAclStr;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class ConfigFileZ : ValueClass
+  {
+    public long bset;
+  }
+}

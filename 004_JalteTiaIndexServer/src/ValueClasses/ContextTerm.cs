@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class ContextTerm
+  {
+    public int docNum;
+    public string term;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class CopySordZ : ValueClass
+  {
+    public long bset;
+  }
+}

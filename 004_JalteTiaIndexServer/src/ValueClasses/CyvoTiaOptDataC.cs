@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class CyvoTiaOptDataC
+  {
+    public int lnRemark;
+    public int lnValue;
+  }
+}

@@ -1,0 +1,11 @@
+namespace JalteTia.IndexServer
+{
+  public class DocHistoryC
+  {
+    public int lnComment;
+    public int lnDocMD5;
+    public int lnGuid;
+    public int lnTStamp;
+    public int lnVersion;
+  }
+}

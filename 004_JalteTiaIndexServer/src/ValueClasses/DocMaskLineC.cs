@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class DocMaskLineC : DocMaskLineDataC
+  {
+    public int lnAcl;
+  }
+}

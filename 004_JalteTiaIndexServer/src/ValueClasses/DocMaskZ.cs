@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class DocMaskZ : ValueClass
+  {
+    public long bset;
+  }
+}

@@ -1,0 +1,9 @@
+namespace JalteTia.IndexServer
+{
+  public class Document : ValueClass
+  {
+    public DocVersion[] atts;
+    public DocVersion[] docs;
+    public string objId;
+  }
+}

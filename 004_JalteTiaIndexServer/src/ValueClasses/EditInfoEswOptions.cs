@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class EditInfoEswOptions
+  {
+    public int reserved;
+  }
+}

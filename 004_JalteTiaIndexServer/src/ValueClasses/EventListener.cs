@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class EventListener : ValueClass
+  {
+    public EventFilter[] filters;
+  }
+}

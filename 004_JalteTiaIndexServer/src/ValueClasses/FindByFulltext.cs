@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class FindByFulltext : ValueClass
+  {
+    public string term;
+  }
+}

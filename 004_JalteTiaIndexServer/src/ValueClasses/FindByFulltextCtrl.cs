@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class FindByFulltextCtrl
+  {
+    public string endTStamp;
+    public string startTStamp;
+  }
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class FindByRegisteredFunction : ValueClass
+  {
+    public Any args;
+    public string functionName;
+  }
+}

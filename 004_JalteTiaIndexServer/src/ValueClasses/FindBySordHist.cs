@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class FindBySordHist : ValueClass
+  {
+    public SordHistKey[] histKeys;
+  }
+}

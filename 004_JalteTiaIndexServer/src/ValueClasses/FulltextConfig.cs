@@ -1,0 +1,9 @@
+namespace JalteTia.IndexServer
+{
+  public class FulltextConfig : ValueClass
+  {
+    public int flags;
+    public string knowlegeMapUrl;
+    public int source;
+  }
+}

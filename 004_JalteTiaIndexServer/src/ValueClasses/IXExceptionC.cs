@@ -1,0 +1,6 @@
+namespace JalteTia.IndexServer
+{
+  public class IXExceptionC
+  {
+  }
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class KeyInfo : ValueClass
+  {
+    public int id;
+    public string name;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class KeywordZ : ValueClass
+  {
+    public long bset;
+  }
+}

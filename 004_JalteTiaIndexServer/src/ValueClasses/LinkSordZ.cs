@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class LinkSordZ : ValueClass
+  {
+    public long bset;
+  }
+}

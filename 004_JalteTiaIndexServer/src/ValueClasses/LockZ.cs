@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class LockZ : ValueClass
+  {
+    public long bset;
+  }
+}

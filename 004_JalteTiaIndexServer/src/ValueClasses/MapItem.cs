@@ -1,0 +1,9 @@
+namespace JalteTia.IndexServer
+{
+  public class MapItem : ValueClass
+  {
+    public string id;
+    public string key;
+    public string value;
+  }
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class NoteImage
+  {
+    public FileData fileData;
+    public string fileName;
+  }
+}

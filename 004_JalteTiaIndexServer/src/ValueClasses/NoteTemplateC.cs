@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class NoteTemplateC
+  {
+    public int lnName;
+    public int lnText;
+  }
+}

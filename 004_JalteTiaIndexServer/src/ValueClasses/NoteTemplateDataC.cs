@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class NoteTemplateDataC
+  {
+    public int lnOptKey;
+    public int lnOptValue;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class NoteTemplateZ
+  {
+    public long bset;
+  }
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class NoteText
+  {
+    public FontInfo fontInfo;
+    public string text;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class NoteZ : ValueClass
+  {
+    public long bset;
+  }
+}

@@ -1,0 +1,9 @@
+namespace JalteTia.IndexServer
+{
+  public class ObjChangeC
+  {
+    public int lnObjId;
+    public int lnParam2;
+    public int lnTStamp;
+  }
+}

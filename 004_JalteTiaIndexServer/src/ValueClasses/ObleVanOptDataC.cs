@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class ObleVanOptDataC
+  {
+    public int lnRemark;
+    public int lnValue;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class ObleVanStop : ValueClass
+  {
+    public string stopword;
+  }
+}

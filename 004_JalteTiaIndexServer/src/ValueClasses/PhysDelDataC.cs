@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class PhysDelDataC
+  {
+    public int lnGuid;
+    public int lnTStamp;
+  }
+}

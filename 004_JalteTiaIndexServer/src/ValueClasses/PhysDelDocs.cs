@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class PhysDelDocs : ValueClass
+  {
+    public int objId;
+  }
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class PointInfo
+  {
+    public int x;
+    public int y;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class ProcessCopyElements : ValueClass
+  {
+    public CopyOptions copyOptions;
+  }
+}

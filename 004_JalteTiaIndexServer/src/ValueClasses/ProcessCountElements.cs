@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class ProcessCountElements : ValueClass
+  {
+    public CountResult countResult;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class ProcessFulltext : ValueClass
+  {
+    public bool addToFulltext;
+  }
+}

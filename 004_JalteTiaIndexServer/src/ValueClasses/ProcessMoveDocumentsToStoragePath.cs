@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class ProcessMoveDocumentsToStoragePath : ValueClass
+  {
+    public string pathId;
+  }
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class RelationC
+  {
+    public int lnGuid;
+    public int lnTStamp;
+  }
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class ReminderDataC
+  {
+    public int lnDesc;
+    public int lnName;
+  }
+}

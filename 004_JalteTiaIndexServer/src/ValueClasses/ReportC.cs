@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class ReportC
+  {
+    public int lnId;
+    public int lnText;
+  }
+}

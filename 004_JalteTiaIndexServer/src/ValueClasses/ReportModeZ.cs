@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class ReportModeZ : ValueClass
+  {
+    public long bset;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class SearchModeZ : ValueClass
+  {
+    public long bset;
+  }
+}

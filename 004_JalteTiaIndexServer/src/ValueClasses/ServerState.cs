@@ -1,0 +1,9 @@
+namespace JalteTia.IndexServer
+{
+  public class ServerState : ValueClass
+  {
+    public string action;
+    public int actionId;
+    public int subKey;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class SessionOptions : ValueClass
+  {
+    public KeyValue[] options;
+  }
+}

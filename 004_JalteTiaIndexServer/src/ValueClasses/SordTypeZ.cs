@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class SordTypeZ : ValueClass
+  {
+    public long bset;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class SordZ : ValueClass
+  {
+    public long bset;
+  }
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class ThesaurusC
+  {
+    public int lnCompare;
+    public int lnData;
+  }
+}

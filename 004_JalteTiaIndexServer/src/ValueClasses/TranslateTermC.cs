@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class TranslateTermC
+  {
+    public int lnTermLang;
+  }
+}

@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class UserProfileC
+  {
+    public int lnKey;
+    public int lnValue;
+  }
+}

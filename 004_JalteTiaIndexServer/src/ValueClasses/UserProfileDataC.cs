@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class UserProfileDataC
+  {
+    public int lnKey;
+    public int lnValue;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class UserTaskSortOrderZ : ValueClass
+  {
+    public long bset;
+  }
+}

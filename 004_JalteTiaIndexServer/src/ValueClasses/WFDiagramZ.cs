@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class WFDiagramZ : ValueClass
+  {
+    public long bset;
+  }
+}

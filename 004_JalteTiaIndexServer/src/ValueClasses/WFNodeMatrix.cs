@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class WFNodeMatrix : ValueClass
+  {
+    public WFNodeAssoc[] assocs;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class WFNodeZ : ValueClass
+  {
+    public long bset;
+  }
+}

@@ -1,0 +1,7 @@
+namespace JalteTia.IndexServer
+{
+  public class WFTypeZ : ValueClass
+  {
+    public long bset;
+  }
+}

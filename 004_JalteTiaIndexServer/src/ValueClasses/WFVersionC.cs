@@ -1,0 +1,8 @@
+namespace JalteTia.IndexServer
+{
+  public class WFVersionC
+  {
+    public int lnComment;
+    public int lnVersion;
+  }
+}
