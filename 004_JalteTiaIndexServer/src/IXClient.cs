@@ -530,9 +530,11 @@ namespace JalteTia.IndexServer {
 
 			public AliveThread(IXServicePortIF ix) {
 				this.ix = ix;
-				// The thread is created here; it only runs alive() once started.
-				this.thread = new Thread(alive);
 				this.sessions = new ArrayList();
+				// Started here, once the session list exists; a background thread does not keep the process alive.
+				this.thread = new Thread(alive);
+				this.thread.IsBackground = true;
+				this.thread.Start();
 			}
 			
 			
@@ -624,8 +626,8 @@ namespace JalteTia.IndexServer {
 											// failures are retried on the next check.
 											if (tex != null && tex.exceptionType == 2001) {
 												this.sessions.Remove(ss);
-												// Reset restarts the enumeration after Remove.
-												i.Reset();
+												// A fresh enumerator restarts the enumeration after Remove.
+												i = this.sessions.GetEnumerator();
 												this.lastException = t;
 											}
 										}

@@ -7,5 +7,18 @@ namespace JalteTia.IndexServer
     public int id;
     public string name;
     public int type;
+
+    public AclItem()
+    {
+    }
+
+    public AclItem(AclItem rhs) : base(rhs)
+    {
+      access = rhs.access;
+      andGroups = rhs.andGroups;
+      id = rhs.id;
+      name = rhs.name;
+      type = rhs.type;
+    }
   }
 }

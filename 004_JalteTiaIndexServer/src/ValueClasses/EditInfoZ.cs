@@ -4,5 +4,15 @@ namespace JalteTia.IndexServer
   {
     public long bset;
     public SordZ sordZ;
+
+    public EditInfoZ()
+    {
+    }
+
+    public EditInfoZ(long bset, SordZ sordZ)
+    {
+      this.bset = bset;
+      this.sordZ = sordZ;
+    }
   }
 }

@@ -2,6 +2,8 @@ namespace JalteTia.IndexServer
 {
   public class SordC : ObjDataC
   {
+    public static readonly SordZ mbAll = new SordZ(-1);
+
     public string GUID_ADMINISTRATION_BASE;
     public string GUID_COLD_BACKGROUND_IMAGES;
     public string GUID_IX_SCRIPTING_BASE;

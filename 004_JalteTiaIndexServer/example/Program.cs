@@ -1,0 +1,75 @@
+// Example: a caller of the index-server client library, against the server URL given as the first
+// argument (the stand-in that ./run-examples.sh starts).
+using System;
+using System.IO;
+using JalteTia.IndexServer;
+
+class Program
+{
+  static void Main(string[] args)
+  {
+    string url = args[0];
+    IXClient ix = new IXClient(url);
+    Console.WriteLine("server " + ix.Version + " (" + ix.ImplVersion + "), interface " + ix.InterfaceVersion + ", stream " + ix.StreamVersion + ", time " + ix.ServerTime);
+
+    try
+    {
+      ix.login(new ClientInfo(), "anna", "not-her-password", "example-pc", null);
+    }
+    catch (IOException e)
+    {
+      Console.WriteLine("wrong password refused: " + ix.ix.parseException(null, e.Message).message);
+    }
+
+    LoginResult lr = ix.login(new ClientInfo(), "anna", "anna-secret", "example-pc", null);
+    ClientInfo ci = lr.clientInfo;
+    Console.WriteLine("logged in as " + lr.user.name + ", ticket lifetime " + lr.ticketLifetime + " s, constants " + (ix.getCONST(ci) != null));
+
+    string[] ids = new string[2];
+    for (int i = 0; i < 2; i++)
+    {
+      Sord sord = ix.ix.createSord(ci, "1", "1", EditInfoC.mbSord).sord;
+      sord.name = "Example invoice " + (i + 1);
+      ids[i] = ix.ix.checkinSord(ci, sord, SordC.mbAll, LockC.NO).ToString();
+
+      string file = Path.Combine(Path.GetTempPath(), "example-invoice-" + (i + 1) + ".txt");
+      File.WriteAllText(file, "Invoice " + (i + 1) + ": 100 units at 4.50 EUR");
+      Document doc = new Document { objId = ids[i], docs = new[] { new DocVersion { ext = "txt", contentType = "text/plain", version = "1" } } };
+      doc = ix.ix.checkinDocBegin(ci, doc);
+      doc.docs[0].uploadResult = ix.upload(doc.docs[0].url, file);
+      doc = ix.ix.checkinDocEnd(ci, null, null, doc, LockC.NO);
+      Console.WriteLine("checked in entry " + ids[i] + " '" + sord.name + "' with document " + doc.docs[0].id + " (" + doc.docs[0].size + " bytes)");
+    }
+
+    FindInfo findInfo = new FindInfo { findByIndex = new FindByIndex { name = "Example invoice*" } };
+    FindResult page = ix.ix.findFirstSords(ci, findInfo, 1, SordC.mbAll);
+    for (int idx = 0; ; )
+    {
+      foreach (Sord hit in page.sords) Console.WriteLine("found on page " + (idx + 1) + ": " + hit.id + " " + hit.name);
+      idx += page.sords.Length;
+      if (!page.moreResults) break;
+      page = ix.ix.findNextSords(ci, page.searchId, idx, 1, SordC.mbAll);
+    }
+    ix.ix.findClose(ci, page.searchId);
+
+    EditInfo ed = ix.ix.checkoutDoc(ci, ids[0], null, EditInfoC.mbSord, LockC.NO);
+    string copy = Path.Combine(Path.GetTempPath(), "example-download.txt");
+    ix.download(ed.document.docs[0].url, copy);
+    Console.WriteLine("checked out '" + ed.sord.name + "', downloaded: " + File.ReadAllText(copy));
+    ix.download(ed.document.docs[0].url, 11, 9, copy);
+    Console.WriteLine("bytes 11 to 19: " + File.ReadAllText(copy));
+
+    ix.ix.deleteSord(ci, "1", ids[1], LockC.NO, new DeleteOptions());
+    try
+    {
+      ix.ix.checkoutSord(ci, ids[1], EditInfoC.mbSord, LockC.NO);
+    }
+    catch (IOException e)
+    {
+      Console.WriteLine("deleted entry " + ids[1] + ": " + ix.ix.parseException(ci, e.Message).message);
+    }
+
+    ix.logout(ci);
+    Console.WriteLine("logged out");
+  }
+}
