@@ -2,6 +2,7 @@
 // argument (the stand-in that ./run-examples.sh starts).
 using System;
 using System.IO;
+using System.Net;
 using JalteTia.IndexServer;
 
 class Program
@@ -71,5 +72,15 @@ class Program
 
     ix.logout(ci);
     Console.WriteLine("logged out");
+
+    IXConnFactory factory = new IXConnFactory(url, "example", "1.0");
+    factory.SessionOptions["START_DOC_MASK"] = "1";
+    IXConnection conn = factory.Create("anna", "anna-secret", "example-pc", null);
+    Console.WriteLine("connection for " + conn.ConnProperties["user"] + ", ticket " + conn.Login.ci.ticket);
+    // The stand-in ends every session on ?cmd=expire, as a server does when tickets run out.
+    Console.WriteLine("stand-in: " + new WebClient().DownloadString(url + "?cmd=expire").Trim());
+    Console.WriteLine("after expiry: entry " + ids[0] + " is '" + conn.Ix.checkoutSord(ids[0], EditInfoC.mbSord, LockC.NO).sord.name
+      + "', logged in again " + conn.Login.getLoginCount() + " time(s), ticket " + conn.Login.ci.ticket);
+    conn.Close();
   }
 }

@@ -1,7 +1,8 @@
 // STAND-IN: a plain replacement for the index server, the host of the JalteTia.IndexServer client
 // library, which can't be had here. It listens on 127.0.0.1 only and speaks what the client code
 // sends: ?cmd=negotiate, ?cmd=status&mode=txt, IxDataStream POSTs handed to the library's own
-// IxDataStreamServer, and the document upload and download URLs that its answers hand out.
+// IxDataStreamServer, the document upload and download URLs that its answers hand out, and the
+// single sign-on login .../ixlogin (answering for the user this machine runs as).
 // ?cmd=expire (stand-in only) ends every session, as a server does when tickets run out.
 using System;
 using System.Collections.Generic;
@@ -84,6 +85,15 @@ namespace Stubs.IndexServer
       else if (path.EndsWith("/download"))
       {
         Send(res, Service.Download(req.QueryString["id"], long.Parse(req.QueryString["offset"] ?? "0"), long.Parse(req.QueryString["length"] ?? "-1")), "application/octet-stream");
+      }
+      else if (path.EndsWith("/ixlogin"))
+      {
+        string version = dispatcher.negotiate(req.QueryString["streamversion"] ?? "");
+        ClientInfo ci = new ClientInfo { language = req.QueryString["language"], country = req.QueryString["country"], timeZone = req.QueryString["timezone"] };
+        MemoryStream answer = new MemoryStream();
+        new IxDataStream.Output(answer, IxDataStreamRegistry.getRegistry(), version).writeObject(Service.LoginSso(ci));
+        res.Headers["IXDATASTREAM"] = version;
+        Send(res, answer.ToArray(), "application/octet-stream");
       }
       else if (cmd == "negotiate")
       {

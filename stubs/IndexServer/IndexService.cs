@@ -145,6 +145,25 @@ namespace Stubs.IndexServer
       return NewSession(ci, user);
     }
 
+    public LoginResult loginAdmin(ClientInfo ci, string userName, string userPwd, string clientComputer, string reportAsUser)
+    {
+      Authenticate(userName, userPwd);
+      if (!settings.ContainsKey("admin." + userName)) throw Error(5025, userName + " is no administrator");
+      return NewSession(ci, UserOf(reportAsUser));
+    }
+
+    /// <summary>Single sign-on: a session for the user this machine runs as (the answer of .../ixlogin).</summary>
+    public LoginResult LoginSso(ClientInfo ci)
+    {
+      lock (this) return NewSession(ci, new UserInfo { id = 1000, name = Environment.UserName });
+    }
+
+    public void setSessionOptions(ClientInfo ci, SessionOptions opts) { Check(ci).options = opts; }
+
+    public SessionOptions getSessionOptions(ClientInfo ci) { return Check(ci).options ?? new SessionOptions { options = new KeyValue[0] }; }
+
+    public void provideCryptPassword(ClientInfo ci, string encryptionSet, string pwd) { Check(ci).cryptPasswords[encryptionSet] = Decrypt(pwd); }
+
     public void alive(ClientInfo ci) { Check(ci); }
 
     public void logout(ClientInfo ci)
