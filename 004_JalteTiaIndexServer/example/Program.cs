@@ -4,6 +4,9 @@ using System;
 using System.IO;
 using System.Net;
 using JalteTia.IndexServer;
+using JalteTia.IndexServerFW;
+using JalteTia.IndexServerFW.Content;
+using JalteTia.IndexServerFW.MasterData;
 
 class Program
 {
@@ -82,5 +85,18 @@ class Program
     Console.WriteLine("after expiry: entry " + ids[0] + " is '" + conn.Ix.checkoutSord(ids[0], EditInfoC.mbSord, LockC.NO).sord.name
       + "', logged in again " + conn.Login.getLoginCount() + " time(s), ticket " + conn.Login.ci.ticket);
     conn.Close();
+
+    FWConnection fw = (FWConnection)new FWConnFactory(url, "example", "1.0").Create("anna", "anna-secret", "example-pc", null);
+    FWColorCache colors = new FWColorCache(fw.MasterData, 300);
+    Console.WriteLine("colour 1: " + colors.ColorById(1).Name + " #" + colors.ColorById(1).RGB.ToString("X6") + ", colour 9 falls back to " + colors.ColorById(9).Name);
+    FWKeywordList cities = new FWKeywordListCache(fw.MasterData, 300).TryGetValue("CITIES");
+    Console.WriteLine("keywords starting with 'b': " + string.Join(", ", cities.Find("b").ConvertAll(k => k.Text)));
+    Sord entry = fw.Ix.checkoutSord(ids[0], EditInfoC.mbSord, LockC.NO).sord;
+    new FWAclItemList(entry).AddUser(lr.user, 1 | 2).AddGroup(new UserInfo { id = 9, name = "Accounting" }, 1);
+    fw.Ix.checkinSord(entry, SordC.mbAll, LockC.NO);
+    entry = fw.Ix.checkoutSord(ids[0], EditInfoC.mbSord, LockC.NO).sord;
+    new FWAclItemList(entry).Remove(lr.user.id, 1, 2);
+    Console.WriteLine("ACL of entry " + ids[0] + ": " + string.Join(", ", Array.ConvertAll(entry.aclItems, a => a.name + "=" + a.access)));
+    fw.Close();
   }
 }

@@ -59,7 +59,8 @@ namespace JalteTia.IndexServer
       props["user"] = login.lr.user == null ? userName : login.lr.user.name;
       props["computerName"] = computerName;
       IXConnection conn = new IXConnection(login, props);
-      conn.Ix.setSessionOptions(IXSessionOptions.makeSessOptsObj(login.SessionOptions));
+      if (login.SessionOptions.Count != 0)
+        conn.Ix.setSessionOptions(IXSessionOptions.makeSessOptsObj(login.SessionOptions));
       return conn;
     }
 

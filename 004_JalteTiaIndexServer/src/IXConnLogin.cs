@@ -96,6 +96,13 @@ namespace JalteTia.IndexServer {
         }
 
         /// <summary>
+        /// Der Client, über den die Aufrufe erfolgen.
+        /// </summary>
+        public IXClient Client {
+            get { return ixClient; }
+        }
+
+        /// <summary>
         /// Die verschlüsselten Passwörter entnehmen.
         /// </summary>
         public virtual IXProperties EncrPasswords {

@@ -8,13 +8,18 @@ using JalteTia.IndexServer;
 public sealed class StandIn : IDisposable
 {
   public readonly Stubs.IndexServer.IndexServer Server;
+  public readonly string DocumentRoot;
 
   public StandIn() : this(600) { }
 
   internal StandIn(int ticketLifetime)
   {
     string settings = Path.GetTempFileName();
-    File.WriteAllText(settings, "user.Administrator=admin\nadmin.Administrator=true\nuser.anna=pw\nuser.ben=pw2\nmask.0=Basic\nmask.1=Invoice\nticketLifetime=" + ticketLifetime + "\n");
+    DocumentRoot = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName());
+    Directory.CreateDirectory(DocumentRoot);
+    File.WriteAllText(settings, "user.Administrator=admin\nadmin.Administrator=true\nuser.anna=pw\nuser.ben=pw2\n"
+      + "mask.0=Basic|DFS\nmask.1=Invoice|DS\nmask.2=Folder|F\ncolor.0=Black|0\ncolor.1=Red|16711680\n"
+      + "kwlist.CITIES=Berlin|Bremen|Munich\ncounter.INVOICE_NO=1000\ndocumentRoot=" + DocumentRoot + "\nticketLifetime=" + ticketLifetime + "\n");
     TcpListener probe = new TcpListener(IPAddress.Loopback, 0);
     probe.Start();
     int port = ((IPEndPoint)probe.LocalEndpoint).Port;

@@ -61,6 +61,8 @@ namespace Stubs.IndexServer
     private readonly Dictionary<string, byte[]> uploads = new Dictionary<string, byte[]>();
     private readonly Dictionary<int, byte[]> contents = new Dictionary<int, byte[]>();
     private readonly Dictionary<string, List<Sord>> searches = new Dictionary<string, List<Sord>>();
+    private readonly Dictionary<string, KeywordList> keywordLists = new Dictionary<string, KeywordList>();
+    private readonly Dictionary<string, int> counters = new Dictionary<string, int>();
     private int nextId = 2, nextDocId = 1, nextUpload = 1;
 
     public IndexService(Dictionary<string, string> settings, string baseUrl)
@@ -69,6 +71,14 @@ namespace Stubs.IndexServer
       this.baseUrl = baseUrl;
       string lifetime;
       ticketLifetime = settings.TryGetValue("ticketLifetime", out lifetime) ? int.Parse(lifetime) : 600;
+      foreach (string key in settings.Keys.Where(k => k.StartsWith("kwlist.")))
+      {
+        string id = key.Substring(7);
+        string[] words = settings[key].Split('|');
+        keywordLists[id] = new KeywordList { id = id, lockId = -1, children = words.Select((w, i) => new Keyword { id = id + "." + i, text = w, enabled = true }).ToArray() };
+      }
+      foreach (string key in settings.Keys.Where(k => k.StartsWith("counter.")))
+        counters[key.Substring(8)] = int.Parse(settings[key]);
       sords[1] = new Sord { id = 1, guid = "(" + Guid.NewGuid().ToString().ToUpper() + ")", name = "Archive", parentId = 0, type = 1 };
     }
 
@@ -202,14 +212,22 @@ namespace Stubs.IndexServer
     {
       Session s = Check(ci);
       Sord parent = Find(parentId ?? "1");
-      int mask = string.IsNullOrEmpty(maskId) ? 0 : int.Parse(maskId);
-      string maskName;
-      if (!settings.TryGetValue("mask." + mask, out maskName)) throw Error(5008, "Unknown mask " + maskId);
+      MaskName[] masks = settings.Keys.Where(k => k.StartsWith("mask.")).Select(k => Mask(int.Parse(k.Substring(5)), settings[k])).ToArray();
+      int maskNo = string.IsNullOrEmpty(maskId) ? 0 : int.Parse(maskId);
+      MaskName mask = masks.FirstOrDefault(m => m.id == maskNo);
+      if (mask == null) throw Error(5008, "Unknown mask " + maskId);
       EditInfo ei = new EditInfo();
-      ei.sord = new Sord { id = -1, parentId = parent.id, mask = mask, maskName = maskName, name = "", objKeys = new ObjKey[0], ownerId = s.lr.user.id, ownerName = s.lr.user.name, type = 254 };
+      ei.sord = new Sord { id = -1, parentId = parent.id, mask = mask.id, maskName = mask.name, name = "", aclItems = new AclItem[0], objKeys = new ObjKey[0], ownerId = s.lr.user.id, ownerName = s.lr.user.name, type = 254 };
       if (editInfoZ != null && (editInfoZ.bset & EditInfoC.mbMaskNames) != 0)
-        ei.maskNames = settings.Keys.Where(k => k.StartsWith("mask.")).Select(k => new MaskName { id = int.Parse(k.Substring(5)), name = settings[k] }).ToArray();
+        ei.maskNames = masks;
       return ei;
+    }
+
+    static MaskName Mask(int id, string setting)
+    {
+      string[] parts = setting.Split('|');
+      string flags = parts.Length > 1 ? parts[1] : "";
+      return new MaskName { id = id, name = parts[0], documentMask = flags.Contains("D"), folderMask = flags.Contains("F"), searchMask = flags.Contains("S") };
     }
 
     public int checkinSord(ClientInfo ci, Sord sord, SordZ sordZ, LockZ unlockZ)
@@ -342,6 +360,12 @@ namespace Stubs.IndexServer
       dv.ownerId = s.lr.user.id;
       dv.ownerName = s.lr.user.name;
       dv.url = baseUrl + "/download?id=" + dv.id;
+      string root;
+      if (settings.TryGetValue("documentRoot", out root) && root.Length != 0)
+      {
+        dv.physPath = dv.id + "." + dv.ext;
+        System.IO.File.WriteAllBytes(System.IO.Path.Combine(root, dv.physPath), content);
+      }
       contents[dv.id] = content;
       entry.doc = dv.id;
       entry.docVersion = dv;
@@ -354,6 +378,69 @@ namespace Stubs.IndexServer
       Sord entry = Find(objId);
       DocVersion[] docs = entry.docVersion == null ? new DocVersion[0] : new[] { entry.docVersion };
       return new EditInfo { sord = entry, document = new Document { objId = entry.id.ToString(), docs = docs } };
+    }
+
+    public ColorData[] checkoutColors(ClientInfo ci, LockZ lockZ)
+    {
+      Check(ci);
+      return settings.Keys.Where(k => k.StartsWith("color.")).Select(k => new ColorData { id = int.Parse(k.Substring(6)), name = settings[k].Split('|')[0], RGB = int.Parse(settings[k].Split('|')[1]) }).ToArray();
+    }
+
+    public CounterInfo[] checkoutCounters(ClientInfo ci, string[] counterNames, bool incrementCounters, LockZ lockZ)
+    {
+      Check(ci);
+      List<CounterInfo> result = new List<CounterInfo>();
+      foreach (string name in counterNames ?? counters.Keys.ToArray())
+      {
+        if (!counters.ContainsKey(name)) throw Error(5040, "Unknown counter " + name);
+        result.Add(new CounterInfo { name = name, value = counters[name] });
+        if (incrementCounters) counters[name]++;
+      }
+      return result.ToArray();
+    }
+
+    KeywordList KeywordListFor(Session s, string id, LockZ lockZ)
+    {
+      KeywordList list;
+      if (id == null || !keywordLists.TryGetValue(id, out list)) throw Error(5050, "Unknown keyword list " + id);
+      if (lockZ != null && lockZ.bset != LockC.NO.bset)
+      {
+        if (lockZ.bset == LockC.IF_FREE.bset && list.lockId >= 0 && list.lockId != s.lr.user.id)
+          throw Error(5051, "Keyword list " + id + " is locked by " + list.userName);
+        list.lockId = s.lr.user.id;
+        list.userName = s.lr.user.name;
+      }
+      return list;
+    }
+
+    public KeywordList checkoutKeywordList(ClientInfo ci, string kwid, KeywordZ keywordZ, int max, LockZ lockZ)
+    {
+      return KeywordListFor(Check(ci), kwid, lockZ);
+    }
+
+    public Keyword[] checkoutKeywords(ClientInfo ci, string[] kwids, KeywordZ keywordZ, int max, LockZ lockZ)
+    {
+      Session s = Check(ci);
+      return kwids.Select(id => KeywordListFor(s, id, lockZ)).Select(l => new Keyword { id = l.id, text = l.id, children = l.children }).ToArray();
+    }
+
+    /// <summary>Stores the children of each list given (none: only the lock changes) and releases its lock as unlockZ says.</summary>
+    public void checkinKeywords(ClientInfo ci, Keyword[] kws, LockZ unlockZ)
+    {
+      Session s = Check(ci);
+      foreach (Keyword kw in kws)
+      {
+        KeywordList list = KeywordListFor(s, kw.id, null);
+        bool mine = list.lockId < 0 || list.lockId == s.lr.user.id;
+        if (!mine && (kw.children != null || unlockZ == null || unlockZ.bset != LockC.YES.bset))
+          throw Error(5051, "Keyword list " + list.id + " is locked by " + list.userName);
+        if (kw.children != null) list.children = kw.children;
+        if (unlockZ != null && unlockZ.bset != LockC.NO.bset)
+        {
+          list.lockId = -1;
+          list.userName = null;
+        }
+      }
     }
 
     public LoginResult getSessionFromTicket(ClientInfo ci, int options)

@@ -8,6 +8,13 @@ namespace JalteTia.IndexServerFW.ServerEvents {
 		}
 
 		/// <summary>
+		/// There are no credentials on the server: the session is taken from the caller's ticket.
+		/// </summary>
+		public override void login() {
+			lrVal = ix.getSessionFromTicket(ci, 0);
+		}
+
+		/// <summary>
 		/// Any error passed in is thrown again; with none, the session is rebuilt from the ticket.
 		/// </summary>
 		public override int reloginOrThrow(int prevLoginCount, int loopCount, Exception e) {
