@@ -1,0 +1,26 @@
+Imports RBControl
+
+''' <summary>A check conducted on a device after a CheckList; open until closed.</summary>
+Public Class ChecksConducted
+    Inherits BaseClassData
+
+    Public Property checksConductedID As Integer?
+    Public Property deviceID As Integer?
+    Public Property customerID As Integer?
+    Public Property repairID As Integer?
+    Public Property ticketID As Integer?
+    Public Property usersID As Integer?
+    Public Property closed As Boolean
+    Public Property customChecksName As String
+    Public Property status As String
+    Public Property creation As Date?
+    Public Property nextCheck As Date?
+    Public Property description As String
+    Public Property customer As String
+    Public Property user As String
+    Public Property deviceType As String
+    Public Property producer As String
+    Public Property producerWebsite As String
+    Public Property model As String
+    Public Property serial As String
+End Class
