@@ -20,5 +20,11 @@ Public Class Device
     Public Property model As String
     Public Property serial As String
     Public Property description As String
-    Public Property ticketList As New List(Of Ticket)
+
+    ''' <summary>The host's tickets for this device.</summary>
+    Public ReadOnly Property ticketList As List(Of Ticket)
+        Get
+            Return ObjectCreationManager.getListByFilter(deviceID.ToString, "deviceID", GetType(Ticket), DeviceManagementConfig.RootNameSpace, False).Cast(Of Ticket).ToList
+        End Get
+    End Property
 End Class

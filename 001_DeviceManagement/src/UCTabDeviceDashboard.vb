@@ -605,7 +605,7 @@ Class UCTabDeviceDashboard
                     ' The grid to open is chosen by the selected page's Tag. Pages not listed open
                     ' nothing.
                     Select Case tabCtrlDashboard.SelectedItem.Tag
-                        Case tabUsers.Tag
+                        Case tabDashboard.Tag
                             openDataGridSelectedRow(dgUsersChecksPending)
                         Case tabCustomer.Tag
                             openDataGridSelectedRow(dgCustomerChecksConducted)
@@ -615,7 +615,7 @@ Class UCTabDeviceDashboard
 
                 ElseIf test = "rbbtnDevManShowRepairs".ToUpper Then
                     Select Case tabCtrlDashboard.SelectedItem.Tag
-                        Case tabUsers.Tag
+                        Case tabDashboard.Tag
                             openDataGridSelectedRow(dgUsersRepairsPending)
                         Case tabCustomer.Tag
                             openDataGridSelectedRow(dgCustomerRepairs)

@@ -651,7 +651,7 @@ Private Sub adaptRibbonRadioButtons()
                     Select Case tabCtrlDashboard.SelectedItem.Tag
                         ' Compared against each tab's Tag. A selected tab with no matching Case
                         ' opens nothing.
-                        Case tabUsers.Tag
+                        Case tabDashboard.Tag
 
                             openDataGridSelectedRow(dgChecksConducted)
                         Case tabCustomer.Tag
@@ -666,7 +666,7 @@ Private Sub adaptRibbonRadioButtons()
                     'open selected  Repair based on selected TabPage
 
                     Select Case tabCtrlDashboard.SelectedItem.Tag
-                        Case tabUsers.Tag
+                        Case tabDashboard.Tag
                             openDataGridSelectedRow(dgRepair)
                         Case tabCustomer.Tag
                             openDataGridSelectedRow(dgCustomerRepair)

@@ -51,6 +51,7 @@ Public Class Ticket
     Inherits BaseClassData
     Public Property ticketID As Integer?
     Public Property customerID As Integer?
+    Public Property deviceID As Integer?
     Public Property status As String
     Public Property subject As String
 End Class

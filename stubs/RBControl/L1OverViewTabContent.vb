@@ -46,11 +46,15 @@ Public MustInherit Class L1OverViewTabContent
         Return tag.StartsWith("TabPage=")
     End Function
 
-    ''' <summary>Click of a row button: opens the object its CommandParameter names.</summary>
+    ''' <summary>Click of a row button: opens the object its CommandParameter names, or else the one the
+    ''' row's property named by its Tag holds (nothing when the row has no such value).</summary>
     Protected Sub OpenRelatedTabPage(sender As Object, e As RoutedEventArgs)
         Dim button = TryCast(sender, ButtonDranolor)
         If Not IsNothing(button) AndAlso Not IsNothing(button.CommandParameter) Then
             e.Handled = OpenRelatedTabPageByTag(GlobalWindow, "TabPage=" & button.RibbonButtonType.ToString & ";id=" & button.CommandParameter.ToString, Nothing)
+        ElseIf Not IsNothing(button) AndAlso TypeOf button.Tag Is String Then
+            Dim value = TryCast(button.DataContext, BaseClassData)?.getItemValue(button.Tag)
+            If Not IsNothing(value) Then e.Handled = OpenRelatedTabPageByTag(GlobalWindow, "TabPage=" & button.RibbonButtonType.ToString & ";" & button.Tag & "=" & value.ToString, Nothing)
         End If
     End Sub
 
