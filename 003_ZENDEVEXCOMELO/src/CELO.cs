@@ -311,8 +311,8 @@ namespace ZENDEVEX.COM.ELO
 				if ( ( methodInfo.ReturnType.IsInterface ) && ( retVal != null ) )
 				{
 					// COM objects returned as interfaces get their own proxy, so calls on them go
-					// through Invoke as well. Each proxy releases only its own object on Dispose
-					// or finalization.
+					// through Invoke as well. Each proxy releases only its own reference to the
+					// object on Dispose or finalization.
 					CELO dispatcher = new CELO( retVal, methodInfo.ReturnType );
 					retVal = dispatcher.GetTransparentProxy( );
 				}
@@ -335,12 +335,9 @@ namespace ZENDEVEX.COM.ELO
 			// do nothing.
 			if ( this.COM == null ) return;
 
-			// Release the RCW as many times as it takes to get
-			// rid of the thing.  When the reference count reaches
+			// Release this proxy's single reference on the RCW.  When the reference count reaches
 			// 0 the object will physically be released.
-			do
-			{
-			} while ( System.Runtime.InteropServices.Marshal.ReleaseComObject( this.COM ) > 0 );
+			System.Runtime.InteropServices.Marshal.ReleaseComObject( this.COM );
 
 			this.COM = null;
 		}
