@@ -72,7 +72,9 @@ public class IxDataStreamServerIPC: IxDataStreamServer {
     processRequest( null, oStream, iStream );
     iStream.Position = 0L;
     msg.InputStream = iStream;
-    shmipc.Send( msg );
+    SharedMemoryIPC channel = shmipc;
+    if ( channel != null )
+      channel.Send( msg );
   }
 
   public void Done( ) {
