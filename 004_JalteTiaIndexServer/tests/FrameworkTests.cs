@@ -115,6 +115,8 @@ public class FrameworkTests : IClassFixture<StandIn>
     Assert.Equal(1 | 4, acl.Items.Single(a => a.id == 2).access);
     acl.Remove(2, 1, 8); // a right that is not held: nothing changes
     Assert.Equal(1 | 4, acl.Items.Single(a => a.id == 2).access);
+    acl.Remove(42, 1, 1); // an id without an entry: nothing changes
+    Assert.Equal(3, acl.Items.Length);
 
     AclItem andGroup = new AclItem { id = 10, type = 0, access = 1, andGroups = new[] { new IdName { id = 11 } } };
     AclItem[] rest = AclHelper.SubAclItems(acl.Items, new[] { andGroup });

@@ -75,6 +75,9 @@ namespace JalteTia.IndexServerFW.Content {
 					aiToDelete.Add(ai);
 				}
 			}
+			if (aiToDelete.Count == 0) {
+				return;
+			}
 			// remove all matching acl entries and remember rights
 			int rights = 0;
 			foreach (AclItem ai in aiToDelete) {
