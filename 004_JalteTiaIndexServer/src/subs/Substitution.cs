@@ -112,7 +112,7 @@ using System.Collections.Generic;
 		/// </summary>
 		public string creatorName { get {return creatorNameValue;} set { this.creatorNameValue = value; setChangedMember(16384+0);} }
 		public IList<int> groupsToInheritRights { get {return groupsToInheritRightsValue;} set { this.groupsToInheritRightsValue = value; setChangedMember(1<<5);} }
-		public IList<SubstitutionPeriod> substitutionPeriods { get {return substitutionPeriodsValue;} set {this.substitutionPeriodsValue = value;} }
+		public IList<SubstitutionPeriod> substitutionPeriods { get {return substitutionPeriodsValue;} set { this.substitutionPeriodsValue = value; setChangedMember(1<<15);} }
 		/// <summary>
 		/// Replacing the settings object sets the flag, but changing a field inside it does not.
 		/// </summary>
