@@ -1,4 +1,3 @@
-using IxDataStream;
 using JalteTia.IndexServer;
 
 namespace JalteTia.IndexServer

@@ -1,6 +1,5 @@
 using System;
 using JalteTia.IndexServer;
-using IxDataStream;
 
 namespace JalteTia.IndexServer {
 

@@ -1,5 +1,4 @@
 using System;
-using IxDataStream;
 
 
 namespace JalteTia.IndexServer

@@ -1,6 +1,5 @@
 using System;
 using System.IO;
-using IxDataStream;
 
 namespace JalteTia.IndexServer {
 

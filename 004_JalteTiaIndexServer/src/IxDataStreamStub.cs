@@ -1,6 +1,5 @@
 using System.IO;
 using System.Net;
-using IxDataStream;
 
 namespace JalteTia.IndexServer
 {

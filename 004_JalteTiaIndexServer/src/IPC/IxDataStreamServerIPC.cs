@@ -2,7 +2,6 @@ using System;
 using System.IO;
 using System.Threading;
 using JalteTia.IndexServer.IPC;
-using IxDataStream;
 
 namespace JalteTia.IndexServer.IPC {
 
