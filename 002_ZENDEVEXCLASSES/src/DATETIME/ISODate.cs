@@ -33,11 +33,11 @@ namespace ZENDEVEX.CLASSES.DATETIME
       y = 1 + ((c / 100 % 4) * 5 + m) % 7;
       E = D + (y - 1);
       W = 1 + ((E - 1) % 7);
-      int nextWeek;
+      int isoYear;
       // Determine the matching week of year
       if (D <= 8 - y && y > 4)
       {
-        nextWeek = yyyy - 1;
+        isoYear = yyyy - 1;
         if (y == 5 || (y == 6 && IsLeapYear(yyyy - 1)))
         {
           j = 53;
@@ -49,9 +49,9 @@ namespace ZENDEVEX.CLASSES.DATETIME
       }
       else
       {
-        nextWeek = yyyy;
+        isoYear = yyyy;
       }
-      if (nextWeek == yyyy)
+      if (isoYear == yyyy)
       {
         if (IsLeapYear(yyyy))
         {
@@ -63,11 +63,11 @@ namespace ZENDEVEX.CLASSES.DATETIME
         }
         if (t - D < 4 - W)
         {
-          nextWeek = yyyy + 1;
+          isoYear = yyyy + 1;
           j = 1;
         }
       }
-      if (nextWeek == yyyy)
+      if (isoYear == yyyy)
       {
         t = D + (7 - W) + (y - 1);
         j = t / 7;
