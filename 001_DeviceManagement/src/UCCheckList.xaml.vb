@@ -198,18 +198,22 @@ Public Class UCCheckList
     ''' the timer keeps running.
     ''' </summary>
     Private Sub tmeFadeOut_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmeFadeOut.Elapsed
-        If Not statusBar.Items(0).Tag = "Close" Then
+        Dispatcher.Invoke(New Action(Sub()
+                                         If Not statusBar.Items(0).Tag = "Close" Then
 
-            statusBar.Items.Clear()
-            tmeFadeOut.Stop()
-        End If
+                                             statusBar.Items.Clear()
+                                             tmeFadeOut.Stop()
+                                         End If
+                                     End Sub))
     End Sub
 
     Public Sub Fill_Checklist()
 
         Try
             spCheckPoints.Children.Clear()
-            checkListObj.checkListResultList.Clear()
+            If Not IsNothing(checkListObj) Then
+                checkListObj.checkListResultList.Clear()
+            End If
 
             ' An empty check list leaves the panel empty, and the edit mode is not applied again.
             If IsNothing(checkListObj) OrElse checkListObj.checkFieldPositions.Count = 0 Then
@@ -533,7 +537,7 @@ Public Class UCCheckList
                 Dim textBox As TextBox = sender
 
 
-                If Not IsNothing(contextObject.getItemValue(columnValue)) AndAlso (IsNumeric(contextObject.getItemValue(columnValue)) AndAlso Double.Parse(contextObject.getItemValue(columnValue)) >= checkFieldType.minValue And Double.Parse(contextObject.getItemValue(columnValue)) <= checkFieldType.maxValue) Then
+                If Not IsNothing(contextObject.getItemValue(columnValue)) AndAlso (IsNumeric(contextObject.getItemValue(columnValue)) AndAlso Double.Parse(contextObject.getItemValue(columnValue)) >= checkFieldType.minValue AndAlso Double.Parse(contextObject.getItemValue(columnValue)) <= checkFieldType.maxValue) Then
                     valueCorrect = True
                 Else
                     valueCorrect = False
