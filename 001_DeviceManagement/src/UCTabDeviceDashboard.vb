@@ -61,7 +61,14 @@ Class UCTabDeviceDashboard
     ''' </summary>
     Private Sub Me_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         currentUser = getCurrentUser(L0RootNameSpace)
+        If initializedHandlers Then
+            RemoveHandler ObjectCreationManager.ObjectAddedOrChanged, AddressOf handleObjectManagerEvent
+            AddHandler ObjectCreationManager.ObjectAddedOrChanged, AddressOf handleObjectManagerEvent
+        End If
         initializeDashboard()
+    End Sub
+    Private Sub Me_Unloaded(sender As Object, e As RoutedEventArgs) Handles Me.Unloaded
+        RemoveHandler ObjectCreationManager.ObjectAddedOrChanged, AddressOf handleObjectManagerEvent
     End Sub
 #End Region
 
@@ -208,7 +215,7 @@ Class UCTabDeviceDashboard
                     objType = GetType(Repair) OrElse
                     objType = GetType(Ticket) OrElse
                     objType = GetType(TicketPosition) OrElse
-                    objType = GetType(IAppointment) Then
+                    TypeOf addedOrChangedObject Is IAppointment Then
 
                 refreshContent()
             ElseIf objType = GetType(PhoneCall) Then
@@ -234,14 +241,16 @@ Class UCTabDeviceDashboard
                 End Try
             Else
                 ' Clearing ItemsSource first means an empty result leaves the grid empty rather
-                ' than showing the last list. This also replaces whatever actualizeFilterForUsers
-                ' put in the grid, so a background reload shows all rows from the loader
-                ' regardless of the user filter.
-                dgUsersChecksPending.ItemsSource = Nothing
-                If checksConductedList.Count > 0 Then
-                    ' Highest ID first.
-                    checksConductedList = checksConductedList.OrderByDescending(Function(x) x.checksConductedID).ToList
-                    dgUsersChecksPending.ItemsSource = checksConductedList
+                ' than showing the last list. While the user filter is on, a background reload
+                ' shows that user's rows again.
+                If initializedHandlers AndAlso chkFilterUsers.IsChecked Then
+                    actualizeFilterForUsers()
+                Else
+                    dgUsersChecksPending.ItemsSource = Nothing
+                    If checksConductedList.Count > 0 Then
+                        ' Highest ID first.
+                        dgUsersChecksPending.ItemsSource = checksConductedList.OrderByDescending(Function(x) x.checksConductedID).ToList
+                    End If
                 End If
             End If
         Catch ex As Exception
@@ -256,10 +265,13 @@ Class UCTabDeviceDashboard
                 Catch ex As ThreadInterruptedException
                 End Try
             Else
-                dgUsersRepairsPending.ItemsSource = Nothing
-                If repairList.Count > 0 Then
-                    repairList = repairList.OrderByDescending(Function(x) x.repairID).ToList
-                    dgUsersRepairsPending.ItemsSource = repairList
+                If initializedHandlers AndAlso chkFilterUsers.IsChecked Then
+                    actualizeFilterForUsers()
+                Else
+                    dgUsersRepairsPending.ItemsSource = Nothing
+                    If repairList.Count > 0 Then
+                        dgUsersRepairsPending.ItemsSource = repairList.OrderByDescending(Function(x) x.repairID).ToList
+                    End If
                 End If
             End If
         Catch ex As Exception
@@ -447,6 +459,9 @@ Class UCTabDeviceDashboard
         If devID.HasValue Then
             Dim deviceList As List(Of Device) = getListByFilter("deviceID = " & devID, GetType(Device), L0RootNameSpace).Cast(Of Device).ToList
             dgDeviceDevices.ItemsSource = deviceList
+            If deviceList.Count > 0 Then
+                dgDeviceDevices.SelectedItem = deviceList(0)
+            End If
             ' Builds e.g. "closed = 'true' AND deviceID = 12" for closed repairs. The next query
             ' uses 'false' for the pending ones.
             Dim repairConductedList As List(Of Repair) = getListByFilter("closed = 'true' AND deviceID = " & devID, GetType(Repair), L0RootNameSpace).Cast(Of Repair).ToList
