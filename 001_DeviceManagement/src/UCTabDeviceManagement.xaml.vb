@@ -68,9 +68,17 @@ Public Class UCTabDeviceManagement
     ''' </summary>
     Private Sub Me_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         currentUser = ACLManager.getCurrentUser(L0RootNameSpace)
+        If initializedHandlers Then
+            RemoveHandler ObjectCreationManager.ObjectAddedOrChanged, AddressOf handleObjectManagerEvent
+            AddHandler ObjectCreationManager.ObjectAddedOrChanged, AddressOf handleObjectManagerEvent
+        End If
         initializeDashboard()
 
 
+    End Sub
+
+    Private Sub Me_Unloaded(sender As Object, e As RoutedEventArgs) Handles Me.Unloaded
+        RemoveHandler ObjectCreationManager.ObjectAddedOrChanged, AddressOf handleObjectManagerEvent
     End Sub
     ''' <summary>
     ''' Each call returns a new button that is not in the visual tree, so nothing set on it persists
@@ -204,7 +212,7 @@ Public Class UCTabDeviceManagement
 
 
         ' Unlike checks and repairs, all devices are loaded without a closed filter.
-        deviceList = ObjectCreationManager.getObjectList(GetType(Device), L0RootNameSpace, False, False, False).Cast(Of Device).ToList
+        deviceList = ObjectCreationManager.getObjectList(GetType(Device), L0RootNameSpace, False, False, False).Cast(Of Device).OrderByDescending(Function(x) x.createTime).ToList
         RaiseEvent DevicesLoaded()
 
     End Sub
@@ -248,7 +256,7 @@ Public Class UCTabDeviceManagement
                     objectType = GetType(Repair) OrElse
                     objectType = GetType(Ticket) OrElse
                     objectType = GetType(TicketPosition) OrElse
-                    objectType = GetType(IAppointment) Then
+                    GetType(IAppointment).IsAssignableFrom(objectType) Then
                 refreshContent()
             ElseIf objectType = GetType(PhoneCall) Then
                 ' Runs on the calling thread rather than a new one, so the caller waits for the
@@ -277,12 +285,14 @@ Public Class UCTabDeviceManagement
             Else
                 ' Cleared first, so an empty result shows an empty grid instead of the previous
                 ' rows.
-                dgChecksConducted.ItemsSource = Nothing
-                If checksConductedList.Count > 0 Then
-                    ' Newest first. The field is replaced by the sorted copy, so the grid and the
-                    ' field hold the same list.
-                    checksConductedList = checksConductedList.OrderByDescending(Function(x) x.createTime).ToList
-                    dgChecksConducted.ItemsSource = checksConductedList
+                If initializedHandlers AndAlso chkFilterUsers.IsChecked Then
+                    actualizeFilterForUsers()
+                Else
+                    dgChecksConducted.ItemsSource = Nothing
+                    If checksConductedList.Count > 0 Then
+                        ' Newest first. The grid gets a sorted copy and the field is left as loaded.
+                        dgChecksConducted.ItemsSource = checksConductedList.OrderByDescending(Function(x) x.createTime).ToList
+                    End If
                 End If
             End If
 
@@ -300,10 +310,13 @@ Public Class UCTabDeviceManagement
 
                 End Try
             Else
-                dgRepair.ItemsSource = Nothing
-                If repairList.Count > 0 Then
-                    repairList = repairList.OrderByDescending(Function(x) x.createTime).ToList
-                    dgRepair.ItemsSource = repairList
+                If initializedHandlers AndAlso chkFilterUsers.IsChecked Then
+                    actualizeFilterForUsers()
+                Else
+                    dgRepair.ItemsSource = Nothing
+                    If repairList.Count > 0 Then
+                        dgRepair.ItemsSource = repairList.OrderByDescending(Function(x) x.createTime).ToList
+                    End If
                 End If
             End If
         Catch ex As Exception
@@ -324,7 +337,6 @@ Public Class UCTabDeviceManagement
             Else
                 dgDeviceDevices.ItemsSource = Nothing
                 If deviceList.Count > 0 Then
-                    deviceList = deviceList.OrderByDescending(Function(x) x.createTime).ToList
                     dgDeviceDevices.ItemsSource = deviceList
                 End If
             End If
@@ -561,6 +573,7 @@ Private Sub adaptRibbonRadioButtons()
             tbDeviceDevices.Text = "Gerät"
             dgDeviceRepair.ItemsSource = Nothing
             dgDeviceChecksConducted.ItemsSource = Nothing
+            dgDeviceTickets.ItemsSource = Nothing
             dgDeviceDevices.ItemsSource = deviceList
 
         End If
