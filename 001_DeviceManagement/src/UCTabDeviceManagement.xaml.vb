@@ -428,22 +428,22 @@ Private Sub adaptRibbonRadioButtons()
   
     Private Sub actualizeFilterForUsers()
 
-        Dim tmp As Users = Nothing
+        Dim selUser As Users = Nothing
 
         If chkFilterUsers.IsChecked AndAlso Not IsNothing(cboxFilterUsers.SelectedItem) AndAlso TypeOf cboxFilterUsers.SelectedItem Is Users Then
             Try
-                tmp = CType(cboxFilterUsers.SelectedItem, Users)
+                selUser = CType(cboxFilterUsers.SelectedItem, Users)
             Catch ex As Exception
                 'vermutlich ein Neuer: User
             End Try
             ' A user without an ID leaves both grids and headers unchanged.
-            If Not IsNothing(tmp) AndAlso tmp.ID.HasValue Then
+            If Not IsNothing(selUser) AndAlso selUser.ID.HasValue Then
 
-                tbUsersChecks.Text = "Anstehende Prüfungen für  " & tmp.fullName
-                tbUsersRepairs.Text = "Anstehende Reparaturen für Benutzer " & tmp.fullName
+                tbUsersChecks.Text = "Anstehende Prüfungen für  " & selUser.fullName
+                tbUsersRepairs.Text = "Anstehende Reparaturen für Benutzer " & selUser.fullName
 
-                Dim filteredRepairList As List(Of BaseClassData) = ObjectCreationManager.getListByFilter("closed = 'false' AND userID = " & tmp.ID, GetType(Repair), L0RootNameSpace)
-                Dim filteredCheckList As List(Of ChecksConducted) = ObjectCreationManager.getListByFilter("closed = 'false' AND userID = " & tmp.ID, GetType(ChecksConducted), L0RootNameSpace).Cast(Of ChecksConducted).ToList
+                Dim filteredRepairList As List(Of BaseClassData) = ObjectCreationManager.getListByFilter("closed = 'false' AND userID = " & selUser.ID, GetType(Repair), L0RootNameSpace)
+                Dim filteredCheckList As List(Of ChecksConducted) = ObjectCreationManager.getListByFilter("closed = 'false' AND userID = " & selUser.ID, GetType(ChecksConducted), L0RootNameSpace).Cast(Of ChecksConducted).ToList
 
                 dgRepair.ItemsSource = filteredRepairList.OrderByDescending(Function(x) x.createTime).ToList
                 dgChecksConducted.ItemsSource = filteredCheckList.OrderByDescending(Function(x) x.createTime).ToList
