@@ -536,8 +536,7 @@ Private Sub adaptRibbonRadioButtons()
 
     End Sub
 
-    Private Sub filterForDevice(deviceID As Nullable(Of Integer))
-        Dim filterDeviceID As Nullable(Of Integer) = deviceID
+    Private Sub filterForDevice(filterDeviceID As Nullable(Of Integer))
 
 
         If filterDeviceID.HasValue Then
