@@ -534,7 +534,6 @@ Public Class UCCheckList
             Dim valueCorrect As Boolean = False
 
             If TypeOf (sender) Is TextBox Then
-                Dim textBox As TextBox = sender
 
 
                 If Not IsNothing(contextObject.getItemValue(columnValue)) AndAlso (IsNumeric(contextObject.getItemValue(columnValue)) AndAlso Double.Parse(contextObject.getItemValue(columnValue)) >= checkFieldType.minValue AndAlso Double.Parse(contextObject.getItemValue(columnValue)) <= checkFieldType.maxValue) Then
@@ -543,7 +542,6 @@ Public Class UCCheckList
                     valueCorrect = False
                 End If
             ElseIf TypeOf (sender) Is DatePicker Then
-                Dim datePickerControl As DatePicker = sender
                 If Not IsNothing(contextObject.getItemValue(columnValue)) AndAlso IsDate(contextObject.getItemValue(columnValue)) AndAlso (Date.Parse(contextObject.getItemValue(columnValue)) >= Date.Parse(checkFieldType.minValue) And Date.Parse(contextObject.getItemValue(columnValue)) <= Date.Parse(checkFieldType.maxValue)) Then
                     valueCorrect = True
                 Else
@@ -551,7 +549,6 @@ Public Class UCCheckList
                 End If
 
             ElseIf TypeOf (sender) Is CheckBox Then
-                Dim switchValidation As CheckBox = sender
 
                 If Not IsNothing(contextObject.getItemValue(columnValue)) AndAlso contextObject.getItemValue(columnValue) = (checkFieldType.minValue <> 0) Then
                     valueCorrect = True
